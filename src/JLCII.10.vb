@@ -1,12 +1,6 @@
 Partial Public Class JLCII
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Compared against CT together with plain numeric codes when deciding which sensor controls to
-    ''' clear.
-    ''' </summary>
-    Const MD322V As Integer = &H65
-
     Private Sub ClearAlarms_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearAlarms.Click
 
         ' Nothing is reset while selb4() returns True.

@@ -1,12 +1,6 @@
 Partial Public Class JLCII
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Device code compared against CT, alongside the literal codes 1, 23, 16, 6, 4, 8 and 180, in
-    ''' the sensor 1 direction handlers.
-    ''' </summary>
-    Const MD322V As Integer = 101
-
     '#######################################################################################
     ' MPXr
     '#######################################################################################
