@@ -68,8 +68,9 @@ Partial Public Class JLCII
         Else
             mAhPreWarnButton.Visible = False
         End If
-        ' Only 60 to 69 and 160 to 169 show the baud rate correction.
-        If (CT >= 60 And CT < 70) Or (CT >= 160 And CT < 170) Then
+        ' Only 60 to 69 and 160 to 169 at the JIVE rate of 9600 baud show the baud rate correction,
+        ' the rule that jbchandler applies too.
+        If ((CT >= 60 And CT < 70) Or (CT >= 160 And CT < 170)) And baud = 9600 Then
             Expert2.Visible = True
             Standard2.Visible = False
             BaudrateCorr.Visible = True

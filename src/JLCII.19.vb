@@ -9,6 +9,9 @@ Partial Public Class JLCII
     ''' runs nested.
     ''' </summary>
     Private Sub JLog2select_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JLog2select.SelectedIndexChanged
+        ' The presets below pass selb4; JLTS at the end decides whether a type is now chosen.
+        Dim selecting As Boolean = justselecting
+        justselecting = True
         '''' due to JLC III change, we want to abandon a CT and change to a different CT    -  version 4 Jul 25 2014
         If readCT = False And (CT <> 99 And JLog2select.Text <> "none selected" And JLog2select.Text <> "--------------------") Then
             ' This branch runs only when the user (readCT False) moves from one active variant to
@@ -720,6 +723,8 @@ Partial Public Class JLCII
         ' outalarm and every box above are final.
         showline() '''' put in alarm names for some cases
         Handle_ClearAlarms()
+        justselecting = selecting
+        JLTS()
     End Sub
 
 End Class

@@ -1,16 +1,50 @@
 Partial Public Class JLCII
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Decides from the final state of the selectors whether a logger type is chosen: the JLog2
+    ''' list is offered and its entry gave a code other than 99. Until then selb4 holds the guarded
+    ''' settings back, and the selectors stay orange to ask for a choice.
+    ''' </summary>
     Private Sub JLTS()
         Dim a As Color
-
+        jlogtypeselected = JLog2select.Visible And CT <> 99
+        If jlogtypeselected Then a = SystemColors.Window Else a = Color.FromArgb(SDmeas, 192, 128)
+        Tselect.BackColor = a
+        V2select.BackColor = a
+        JLog2select.BackColor = a
+        JLog20select.BackColor = a
     End Sub
 
     Private Sub JLog20select_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JLog20select.SelectedIndexChanged
 
     End Sub
+    ''' <summary>
+    ''' Offers the baud-rate correction only where its help text says it acts: a JIVE type (60 to
+    ''' 69, 160 to 169) at the JIVE rate of 9600 baud. While field 47 of a file fills the
+    ''' selectors it waits for the forced update that follows. A correction that came with a file
+    ''' and no longer acts is pointed out once per read.
+    ''' </summary>
     Private Sub jbchandler()
-
+        If jbcena_readfile Then Exit Sub
+        If ((CT >= 60 And CT < 70) Or (CT >= 160 And CT < 170)) And baud = 9600 Then
+            If Not BaudrateCorr.Visible Then
+                Expert2.Visible = True
+                Standard2.Visible = False
+            End If
+            BaudrateCorr.Visible = True
+            Label96.Visible = True
+        Else
+            If jbcena And BaudrateCorr.Value <> 0 And Not jbcmsgshown Then
+                MsgBox("Die Baudraten-Korrektur wirkt nur mit der Baudrate ""JIVE"" bzw. 9600!" & vbLf & _
+                       "The baud rate correction is effective only with the baud rate ""JIVE"" or 9600!")
+                jbcmsgshown = True
+            End If
+            Expert2.Visible = False
+            Standard2.Visible = False
+            BaudrateCorr.Visible = False
+            Label96.Visible = False
+        End If
     End Sub
 
 
@@ -576,15 +610,26 @@ Partial Public Class JLCII
         showline()
     End Sub
     
+    ''' <summary>
+    ''' Toggles HoTT, which showline writes as bit 8 of field 10, as SBUSregister_Click toggles
+    ''' SBreg. The button shows the state: red on, grey off.
+    ''' </summary>
     Private Sub HoTTbutton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HoTTbutton.Click
         Dim a As Color
+        If HoTT Then HoTTOFF() Else HoTTON()
+        showline()
     End Sub
     Private Sub HoTTON()
         Dim a As Color
+        a = Color.Red
+        HoTT = True
+        HoTTbutton.BackColor = a
     End Sub
     Private Sub HoTTOFF()
         Dim a As Color
-
+        a = Color.LightGray
+        HoTT = False
+        HoTTbutton.BackColor = a
     End Sub
     Private Sub HVBECon()
         HVBEC.Visible = True

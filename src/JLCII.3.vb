@@ -219,6 +219,8 @@ Partial Public Class JLCII
         MsgBox("Beachten Sie die Hilfe-Funktionen! Wenn Sie mit der Maus über einem JLC-Desktop-Element stehen oder hineinklicken, erscheint in der Textbox unten links eine passende Hilfe. Außerdem befinden sich einige Links auf dem Desktop von JLC, die direkt in die JLog Home Page zeigen und JLC temporär in einen Browser verwandeln." & vbLf &
                "-------------------------------------------------------------------------------------" & vbLf &
                "Note the Help Function! If you hover the mouse pointer over a or click into a JLC desktop item, a suitable help appears in the text box at the bottom left. In addition, some links on the desktop of JLC point directly into the JLog home page and JLC temporarily transforms into a browser.")
+        ' The presets below are not the user's choices, so selb4 lets them pass.
+        justselecting = True
         busmaster.Visible = False
         Sniffer.Visible = False
 
@@ -562,6 +564,7 @@ Partial Public Class JLCII
 
         Label84.Visible = False
         UDwiring.Visible = False
+        justselecting = False
     End Sub
 
     'Start controls

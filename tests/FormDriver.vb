@@ -47,3 +47,34 @@ Module FormDriver
     End Function
 
 End Module
+
+''' <summary>A CONFIG.txt in a fresh temporary folder, read into or written by the form's dialogs.</summary>
+Class ConfigFile
+    Implements IDisposable
+    ReadOnly folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    ReadOnly Property FileName As String
+        Get
+            Return Path.Combine(folder, "CONFIG.txt")
+        End Get
+    End Property
+
+    Sub New(Optional content As String = Nothing)
+        Directory.CreateDirectory(folder)
+        If content IsNot Nothing Then File.WriteAllText(FileName, content & vbCrLf)
+    End Sub
+
+    Function ReadInto(form As JLCII) As List(Of String)
+        form.ReadCFG.FileName = FileName
+        Return Answering(Sub() form.ReadFile.PerformClick())
+    End Function
+
+    Function GenerateFrom(form As JLCII) As List(Of String)
+        File.Delete(FileName)
+        form.SaveCFG.FileName = FileName
+        Return Answering(Sub() form.Generate.PerformClick())
+    End Function
+
+    Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(folder, True)
+    End Sub
+End Class
