@@ -78,3 +78,10 @@ Class ConfigFile
         Directory.Delete(folder, True)
     End Sub
 End Class
+
+Module Gestures
+    ''' <summary>Raises a control's own event the way the mouse does, e.g. "OnMouseHover" or "OnClick".</summary>
+    Sub Raise(target As Control, handler As String)
+        GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+    End Sub
+End Module
