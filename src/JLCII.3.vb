@@ -149,10 +149,11 @@ Partial Public Class JLCII
     Dim mpxt4val As Integer = 16
     Dim mpxt5val As Integer = 16
     ''' <summary>
-    ''' A VB array bound of 16 gives 17 elements, indices 0 to 16. The same holds for mpxsensors2.
+    ''' 17 elements, indices 0 to 16, each starting at 16 ("-"), as the mpx values do, so that an
+    ''' unassigned slot never counts as a taken address. The same holds for mpxsensors2.
     ''' </summary>
-    Dim mpxsensors(16) As Integer
-    Dim mpxsensors2(16) As Integer
+    Dim mpxsensors() As Integer = Enumerable.Repeat(16, 17).ToArray()
+    Dim mpxsensors2() As Integer = Enumerable.Repeat(16, 17).ToArray()
 
     'BUSMASTER REGISTER FIELDS
     Dim jlogtype As Integer = 0

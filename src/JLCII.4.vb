@@ -489,7 +489,7 @@ Partial Public Class JLCII
 
     '---------------------------------------------------------------------------------------------------------------
     'Checkbox usegear
-    Private Sub gearbutton_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gearbutton.CheckStateChanged
+    Private Sub gearbutton_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gearbutton.CheckedChanged
         If selb4() Then Exit Sub
         ' CheckState converts to Boolean. Unchecked gives False, while Checked and Indeterminate
         ' both give True.
@@ -523,7 +523,7 @@ Partial Public Class JLCII
 
     '----------------------------------------------------------------------------------------------
     'Checkbox use ratio
-    Private Sub ratiobutton_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ratiobutton.CheckStateChanged
+    Private Sub ratiobutton_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ratiobutton.CheckedChanged
         If selb4() Then Exit Sub
         If ratiobutton.CheckState Then
             usegear = False
@@ -554,7 +554,7 @@ Partial Public Class JLCII
 
     '------------------------------------------------------------------------------------------------------------------
     'Checkbox LogStop
-    Private Sub LogStop_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogStop.CheckStateChanged
+    Private Sub LogStop_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogStop.CheckedChanged
         If selb4() Then Exit Sub
 
         ' The CheckState enum is stored as its value: 0 unchecked, 1 checked, 2 indeterminate.
@@ -574,7 +574,7 @@ Partial Public Class JLCII
 
     '---------------------------------------------------------------------
     'Checkbox Reset
-    Private Sub Reset_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reset.CheckStateChanged
+    Private Sub Reset_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reset.CheckedChanged
         If selb4() Then Exit Sub
         logreset = Reset.CheckState
         showline()

@@ -236,9 +236,9 @@ Partial Public Class JLCII
                                 LSextrpm = &H0
                             End If
 
-                            ' Only the listed combinations change LogStop. reb 5 and 6 match
-                            ' neither list, so the box keeps its previous state.
-                            If reb = 1 Or reb = 3 Or reb = 7 Then LogStop.Checked = True
+                            ' Only the listed combinations change LogStop. reb 6 matches neither
+                            ' list, so the box keeps its previous state.
+                            If reb = 1 Or reb = 3 Or reb = 5 Or reb = 7 Then LogStop.Checked = True
                             ' Without the log-stop bit, external-RPM influence is switched off and
                             ' disabled as well.
                             If reb = 0 Or reb = 2 Or reb = 4 Then
@@ -545,14 +545,14 @@ Partial Public Class JLCII
                     Case 29
                         rpmpolenumber = Val(tempstr)
                         ' Bit 7 marks motor plus BL sensing. After it is removed, any value above
-                        ' &H1F is taken as bit 6 set, which marks motor sensing. Example: &HCE →
-                        ' 78 → 14 poles.
+                        ' &H3F has bit 6 set, which marks motor sensing. Example: &HCE → 78 → 14
+                        ' poles; &HA8 (BL, written by showline) → 40 poles.
                         If rpmpolenumber > &H80 Then
                             rpmMot.Checked = True
                             rpmBL.Checked = True
                             rpmpolenumber = rpmpolenumber - 128
                         End If
-                        If rpmpolenumber > &H1F Then
+                        If rpmpolenumber > &H3F Then
                             rpmMot.Checked = True
                             rpmpolenumber = rpmpolenumber - 64
                         End If
