@@ -535,6 +535,8 @@ Partial Public Class JLCII
         HVBEClabel.Visible = False
         ' The form opens in the reduced view, with only Expert1 offered for switching.
         Expert1.Visible = True
+        ' Mono stacks the child windows anew when it shows them; this keeps the cover on top.
+        Expert1.BringToFront()
         Standard1.Visible = False
         Expert2.Visible = False
         Standard2.Visible = False
