@@ -611,7 +611,7 @@ Partial Public Class JLCII
     End Sub
     
     ''' <summary>
-    ''' Toggles HoTT, which showline writes as bit 8 of field 10, as SBUSregister_Click toggles
+    ''' Toggles HoTT, which showline writes as the 8 in field 10, as SBUSregister_Click toggles
     ''' SBreg. The button shows the state: red on, grey off.
     ''' </summary>
     Private Sub HoTTbutton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HoTTbutton.Click

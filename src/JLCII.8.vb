@@ -255,7 +255,7 @@ Partial Public Class JLCII
                         ' The HoTT detection depends only on CT and is set here while field 10 is
                         ' parsed.
                         If CT = 62 Or CT = 72 Or CT = 81 Or CT = 162 Or CT = 172 Or CT = 92 Then hottdetected = True
-                        ' A HoTT type offers the HoTT switch; bit 3 of the field is its state.
+                        ' A HoTT type offers the HoTT switch; the 8 in the field is its state.
                         HoTTbutton.Visible = hottdetected
                         HoTTbutton.Enabled = hottdetected
                         If Val(tempstr) And &H8 Then HoTTON() Else HoTTOFF()
