@@ -86,9 +86,7 @@ Partial Public Class JLCII
                                 Baudrate.Text = "CMT" 'must be JLog1 motor tester
                                 MsgBox("Diese Config-Datei ist für JLog1 für den Motortester SAC. Verwenden Sie JLC 4, um ihn zu bearbeiten!" & vbLf & "This config file is for a JLog1 for the motor tester SAC. Use JLC 4 to process it!")
                             Else
-                                ' The raw field text is shown, including any blank padding left in
-                                ' tempstr.
-                                Baudrate.Text = tempstr
+                                Baudrate.Text = CStr(baud)
                                 If baud = 0 And linelen = 23 Then 'baudrate no longer independet setting
                                     MsgBox("Diese Config-Datei ist für JLog2, Firmware Version 3.2.2B Base. Verwenden Sie JLC 4, um ihn zu bearbeiten!" & vbLf & "This config file is for a JLog2, firmware version 3.2.2B Base. Use JLC 4 to process it!")
                                     BaseLog.Visible = True

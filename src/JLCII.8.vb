@@ -52,7 +52,7 @@ Partial Public Class JLCII
                         ElseIf baud = 38400 And jlogtype = 999 Then
                             Baudrate.Text = "CMT"
                         Else
-                            Baudrate.Text = tempstr
+                            Baudrate.Text = CStr(baud)
                         End If
                     Case 1
                         smode = Val(tempstr)
@@ -438,7 +438,7 @@ Partial Public Class JLCII
                         ' This method never resets COMuse. A protocol/CT combination that matches
                         ' none of these blocks leaves the value from before. Field 46 branches on
                         ' COMuse.
-                        If (tempoer = 1 And (CT = 66 Or CT = 166 Or CT = 76 Or CT = 176 Or CT = 96 Or CT = 106 Or CT = 81 Or CT = 82)) Then
+                        If (tempoer = 1 And (CT = 66 Or CT = 166 Or CT = 76 Or CT = 176 Or CT = 96 Or CT = 106 Or CT = 81 Or CT = 82 Or CT = 65 Or CT = 165 Or CT = 95 Or CT = 105)) Then
                             telemetryHoTT.Text = "JETI v1"
                             Telemetry_reduced.Text = "JETI v1"
                             Telemetry_reduced_CC.Text = "JETI v1"
@@ -488,7 +488,7 @@ Partial Public Class JLCII
                             MPXt4.Text = "-"
                             MPXt5.Text = "-"
                         End If
-                        If (tempoer = 3 And (CT = 66 Or CT = 166 Or CT = 76 Or CT = 176 Or CT = 96 Or CT = 106 Or CT = 81 Or CT = 82)) Then
+                        If (tempoer = 3 And (CT = 66 Or CT = 166 Or CT = 76 Or CT = 176 Or CT = 96 Or CT = 106 Or CT = 81 Or CT = 82 Or CT = 65 Or CT = 165 Or CT = 95 Or CT = 105)) Then
                             telemetryHoTT.Text = "Unidisplay"
                             Telemetry_reduced.Text = "Unidisplay"
                             Telemetry_reduced_CC.Text = "Unidisplay"
