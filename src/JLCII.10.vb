@@ -27,11 +27,6 @@ Partial Public Class JLCII
             ExtTemp1.Value = 0
             Voltage0.Value = 0
             Voltage00.Value = 0
-            ' AlarmLines, alarmlin and outalarm are zeroed here for every CT, before the CT 3 and
-            ' 4 check further down.
-            AlarmLines.Value = 0
-            alarmlin = 0
-            outalarm = 0
 
             ' MD322V is &H65, that is 101. For these CT values the two Voltage controls are
             ' zeroed; for every other CT ExtTemp1 is.

@@ -405,9 +405,11 @@ Partial Public Class JLCII
                 CT = (82)
         End Select
         ' reset baudrate and similar visibility for which it does not apply
-        ImotCal.Visible = True
-        Label87.Visible = True
-        Label88.Visible = True
+        If (CT <> 99) Then
+            ImotCal.Visible = True
+            Label87.Visible = True
+            Label88.Visible = True
+        End If
         ' The clear-alarms spacer disappears as soon as any variant is chosen.
         If (CT <> 99) Then Label86.Visible = False
 
@@ -539,7 +541,7 @@ Partial Public Class JLCII
 
             ' The rpm sensor controls are left out for HiTec (last digit 4) and SPEKTRUM (last
             ' digit 5) codes. The ranges split at MD322 the same way as the test above.
-            If ((CT < (70) And CT <> (64) And CT <> (65)) Or (CT > (MD322) And CT < (107) And CT <> (104) And CT <> (105)) Or (CT > (MD322) And CT < (170) And CT <> (164) And CT <> (165)) Or (CT > 89 And CT < MD322 And CT <> (94) And CT <> (95))) Then
+            If ((CT < (70) And CT <> (64) And CT <> (65)) Or (CT > (MD322) And CT < (107) And CT <> (104) And CT <> (105)) Or (CT > (MD322) And CT < (170) And CT <> (104) And CT <> (105) And CT <> (164) And CT <> (165)) Or (CT > 89 And CT < MD322 And CT <> (94) And CT <> (95))) Then
                 rpmsensorused.Visible = True '**************************************************VT
                 rpmSENSOR.Visible = True
                 Label41.Visible = True
@@ -660,12 +662,12 @@ Partial Public Class JLCII
 
         ' HSS 3 comes only from the HiTec branch above. Any CT that misses this test falls to the
         ' Else, which forces HSS back to 0.
-        If ((HSS = 3) Or (CT = (64) Or CT = (74) Or CT = (164) Or CT = (174) Or CT = (94) Or CT = (105))) Then
+        If ((HSS = 3) Or (CT = (64) Or CT = (74) Or CT = (164) Or CT = (174) Or CT = (94) Or CT = (104))) Then
             SubDevices.Text = "Optima Rx"
             subdevused.BackColor = Color.LawnGreen      'subdev used: reset to on
         Else
             HSS = 0
-            If (CT = (65) Or CT = (75) Or CT = (165) Or CT = (175) Or CT = (95)) Then
+            If (CT = (65) Or CT = (75) Or CT = (165) Or CT = (175) Or CT = (95) Or CT = (105)) Then
                 SubDevices.Text = "TM1000"
                 subdevused.BackColor = Color.LawnGreen      'subdev used: reset to on
             End If

@@ -34,8 +34,8 @@ Partial Public Class JLCII
     Private Sub MinSpeed_ValueChanged(sender As Object, e As EventArgs) Handles MinSpeed.ValueChanged
         ' Values are only kept if they satisfy the rule minimum < 10 * maximum. MaxSpeed is
         ' entered in tens of km/h. For example, MaxSpeed 15 means 150 km/h, so MinSpeed must be
-        ' 149 or less. While the stored maximum is 0, no positive minimum passes this check.
-        If Convert.ToInt32(MinSpeed.Value) < 10 * maxspeedval Then
+        ' 149 or less. While the stored maximum is 0 (unset), any minimum is taken.
+        If Convert.ToInt32(MinSpeed.Value) < 10 * maxspeedval Or maxspeedval = 0 Then
             minspeedval = Convert.ToInt32(MinSpeed.Value)
         Else
             ' A rejected entry puts the control back to the last accepted value. Writing Value
@@ -51,8 +51,8 @@ Partial Public Class JLCII
         showline()
     End Sub
     Private Sub MaxSpeed_ValueChanged(sender As Object, e As EventArgs) Handles MaxSpeed.ValueChanged
-        ' Unlike the minimum check, a minimum of 0 lets any maximum through. For example, with
-        ' minspeedval 149, MaxSpeed must be at least 15, because 10 * 15 = 150 > 149.
+        ' As in the minimum check, an unset minimum of 0 lets any maximum through. For example,
+        ' with minspeedval 149, MaxSpeed must be at least 15, because 10 * 15 = 150 > 149.
         If minspeedval < (10 * Convert.ToInt32(MaxSpeed.Value)) Or minspeedval = 0 Then
             maxspeedval = Convert.ToInt32(MaxSpeed.Value)
         Else

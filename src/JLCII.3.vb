@@ -613,9 +613,11 @@ Partial Public Class JLCII
             smode = 0
         End If
         If sy = "SEQLOG" Then
-            ' The box offers only OK, so choosing SEQLOG always sets smode to 1 whatever the user
-            ' intended.
-            MsgBox("SEQLOG-Mode:" & Chr(10) & "Sind Sie sicher?!" & Chr(10) & "Are you sure?!")
+            ' No puts the box back to NEWLOG, whose own pass then sets smode and the line.
+            If MsgBox("SEQLOG-Mode:" & Chr(10) & "Sind Sie sicher?!" & Chr(10) & "Are you sure?!", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+                SYSmode.Text = "NEWLOG"
+                Exit Sub
+            End If
             smode = 1
         End If
 

@@ -180,8 +180,8 @@ Partial Public Class JLCII
             End If
             AlarmLines.Enabled = True
             SubDevices.Enabled = True
-            ' Unlike CACsaved and ANCsaved, w19k2csaved is not cleared here. A later SER selection
-            ' therefore keeps the warning color that was saved first.
+            ' As with CACsaved and ANCsaved, w19k2csaved is cleared here so the next SER pass
+            ' captures the warning color again.
             If (w19k2csaved And w19k2yellow) Then
                 warning19k2.BackColor = Color.Yellow
                 warning19k2.Visible = True
@@ -189,6 +189,7 @@ Partial Public Class JLCII
                 warning19k2.BackColor = Color.LightGray
                 warning19k2.Visible = False
             End If
+            w19k2csaved = False
             ExtTempSensors.Enabled = True
             ExtTempSensors_reduced.Enabled = True
             If ((ExtTempSensors.Text = "analog") Or CT = 1 Or CT = 23 Or CT = 16 Or CT = 6 Or CT = 8 Or CT = 180 Or CT = MD322V Or CT = 210 Or CT = 211 Or CT = 212 Or CT = 214) Then

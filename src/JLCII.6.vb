@@ -694,7 +694,7 @@ Partial Public Class JLCII
         End If
         If CT = 60 Or CT = 71 Or CT = 160 Or CT = 171 Or CT = 90 Or CT = 91 Then       ' only for UBEC modules 01,03
             If mAhpw = True Then    ' add 32 to extetelem
-                If Not (extetelem And 32) Then
+                If (extetelem And 32) = 0 Then
                     extetelem = extetelem + 32
                 End If
             End If

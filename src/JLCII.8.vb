@@ -547,7 +547,7 @@ Partial Public Class JLCII
                         ' Bit 7 marks motor plus BL sensing. After it is removed, any value above
                         ' &H3F has bit 6 set, which marks motor sensing. Example: &HCE → 78 → 14
                         ' poles; &HA8 (BL, written by showline) → 40 poles.
-                        If rpmpolenumber > &H80 Then
+                        If rpmpolenumber >= &H80 Then
                             rpmMot.Checked = True
                             rpmBL.Checked = True
                             rpmpolenumber = rpmpolenumber - 128

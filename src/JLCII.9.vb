@@ -136,7 +136,7 @@ Partial Public Class JLCII
                 file_stream.Close()
             End Using
 
-        Catch ex As System.AccessViolationException
+        Catch ex As Exception When TypeOf ex Is System.IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException
             MsgBox("Cannot write to " & filename)
 
         End Try
@@ -146,7 +146,7 @@ Partial Public Class JLCII
 
     ''' <summary>
     ''' Lets the user pick a configuration file and reads its first line into conflineRead. didread
-    ''' tells the caller whether a file was chosen.
+    ''' tells the caller whether a file was chosen and read.
     ''' </summary>
     Private Sub readconfig()
 
@@ -160,7 +160,7 @@ Partial Public Class JLCII
         End If
 
 
-        ' Cleared before the dialog so that a cancelled dialog leaves didread False.
+        ' Cleared before the dialog so that a cancelled dialog or a failed read leaves didread False.
         didread = False
 
         G = ""
@@ -204,11 +204,12 @@ Partial Public Class JLCII
                     file_stream.Close()
                 End Using
 
-            Catch ex As System.AccessViolationException
+            Catch ex As Exception When TypeOf ex Is System.IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException
                 MsgBox("Cannot read from " & filename)
+                Exit Sub
             End Try
 
-            ' Reached only when the dialog was not cancelled.
+            ' Reached only when the file was read.
             didread = True
         End If
     End Sub
