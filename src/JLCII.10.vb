@@ -28,9 +28,8 @@ Partial Public Class JLCII
             Voltage0.Value = 0
             Voltage00.Value = 0
 
-            ' MD322V is &H65, that is 101. For these CT values the two Voltage controls are
-            ' zeroed; for every other CT ExtTemp1 is.
-            If CT = 1 Or CT = 23 Or CT = 16 Or CT = 6 Or CT = 4 Or CT = 8 Or CT = 180 Or CT = MD322V Then
+            ' For these CT values the two Voltage controls are zeroed; for every other CT ExtTemp1 is.
+            If CT = 1 Or CT = 23 Or CT = 16 Or CT = 6 Or CT = 4 Or CT = 8 Or CT = 180 Or CT = 101 Then
                 Voltage0.Value = 0
                 Voltage00.Value = 0
             Else

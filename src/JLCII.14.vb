@@ -301,7 +301,7 @@ Partial Public Class JLCII
 
         ' The limits apply only to these device codes. For any other CT value, extt1 is left as
         ' entered in both direction handlers.
-        If CT = 1 Or CT = 23 Or CT = 16 Or CT = 6 Or CT = 4 Or CT = 8 Or CT = 180 Or CT = MD322V Then
+        If CT = 1 Or CT = 23 Or CT = 16 Or CT = 6 Or CT = 4 Or CT = 8 Or CT = 180 Or CT = 101 Then
             ' Example: gt checked with extt1 = 150 gives extt1 = 127 and Voltage00 = 7. Only extt1
             ' and Voltage00 are set here; ExtTemp1.Value is not written. Assigning Voltage00.Value
             ' raises its ValueChanged event when the value differs.
@@ -319,7 +319,7 @@ Partial Public Class JLCII
             ET1gt.Checked = True
         End If
 
-        If CT = 1 Or CT = 23 Or CT = 16 Or CT = 6 Or CT = 4 Or CT = 8 Or CT = 180 Or CT = MD322V Then
+        If CT = 1 Or CT = 23 Or CT = 16 Or CT = 6 Or CT = 4 Or CT = 8 Or CT = 180 Or CT = 101 Then
             ' Bounds for the below direction: values under 2 become 0 with v00 = 0, and values
             ' over 128 become 128 with v00 = 8. Values from 2 to 128 pass unchanged. The above
             ' direction caps one lower, at 127.

@@ -61,7 +61,7 @@ Partial Public Class JLCII
         ' Only the listed logger types support external sensors. Any other type is forced to
         ' "none" with both combos disabled, and the RPM sensor and alarm lines are cleared as
         ' well.
-        If CT <> 60 And CT <> 61 And CT <> 62 And CT <> 63 And CT <> 64 And CT <> 66 And CT <> 160 And CT <> 161 And CT <> 162 And CT <> 163 And CT <> 164 And CT <> 166 And CT <> 90 And CT <> 91 And CT <> 92 And CT <> 93 And CT <> 94 And CT <> 96 And CT <> MD322V And CT <> 102 And CT <> 103 And CT <> 104 And CT <> 106 Then
+        If CT <> 60 And CT <> 61 And CT <> 62 And CT <> 63 And CT <> 64 And CT <> 66 And CT <> 160 And CT <> 161 And CT <> 162 And CT <> 163 And CT <> 164 And CT <> 166 And CT <> 90 And CT <> 91 And CT <> 92 And CT <> 93 And CT <> 94 And CT <> 96 And CT <> 101 And CT <> 102 And CT <> 103 And CT <> 104 And CT <> 106 Then
             ExtTempSensors.Text = "none"
             ExtTempSensors_reduced.Text = "none"
             ExtTempSensors.Enabled = False
@@ -83,7 +83,7 @@ Partial Public Class JLCII
             If ExtTempSensors.Text <> "digital" Then ExtTempSensors.Text = "none"
         End If
 
-        If (CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 64 Or CT = 66 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 164 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 94 Or CT = 96 Or CT = MD322V Or CT = 102 Or CT = 103 Or CT = 104 Or CT = 106) And ExtTempSensors.Text <> "none" Then
+        If (CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 64 Or CT = 66 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 164 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 94 Or CT = 96 Or CT = 101 Or CT = 102 Or CT = 103 Or CT = 104 Or CT = 106) And ExtTempSensors.Text <> "none" Then
             If ExtTempSensors.Text = "digital" Or ExtTempSensors.Text = "Volt+digiTmp" Then
                 MsgBox("Digitale Sensoren: 1-Draht-Bus (plus Stromversorgung): Jeder Sensor hat eine weltweit eindeutige ID (ROMcode). Sie müssen einmalig herausfinden, welcher Sensor welcher der 5 Temperaturen zugeordnet ist!" + vbLf + vbLf + vbCr _
                  + "Digital sensors: 1-wire-bus (plus power supply): Each sensor has a world-wide unique ID (ROMcode). You one-time need to find out which sensor belongs to which of the 5 temperatures!")
@@ -301,8 +301,8 @@ Partial Public Class JLCII
                 Exit Sub
             End If
         Else
-            ' On MD322V, an RPM sensor together with an external sensor clears the alarm lines.
-            If CT = MD322V Then
+            ' On 101, an RPM sensor together with an external sensor clears the alarm lines.
+            If CT = 101 Then
                 If ExtTempSensors.Text <> "none" And rpmSENSOR.Value > 0 Then
                     AlarmLines.Value = 0
                     alarmlin = 0

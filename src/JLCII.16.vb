@@ -159,7 +159,7 @@ Partial Public Class JLCII
 
         ' This device-type list recurs through the method. The copies used for sensors and the
         ' adapter leave out 81 and 82, whose K4 pins get their own labels below.
-        If CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 66 Or CT = 81 Or CT = 82 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 96 Or CT = MD322V Or CT = 102 Or CT = 103 Or CT = 106 Then
+        If CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 66 Or CT = 81 Or CT = 82 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 96 Or CT = 101 Or CT = 102 Or CT = 103 Or CT = 106 Then
             K42text.Text = "ungenutzt / not in use"
             K41text.Text = "ungenutzt / not in use"
         End If
@@ -171,7 +171,7 @@ Partial Public Class JLCII
         End If
         ' Outside this list, alarm lines and the RPM sensor are cleared. tempsensor survives only
         ' for 64, 164, 94 and 104, which keep a sensor only if it is "digital".
-        If CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 66 Or CT = 81 Or CT = 82 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 96 Or CT = MD322V Or CT = 102 Or CT = 103 Or CT = 106 Then
+        If CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 66 Or CT = 81 Or CT = 82 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 96 Or CT = 101 Or CT = 102 Or CT = 103 Or CT = 106 Then
             outalarm = alarmlin
         Else
             alarmlin = 0
@@ -238,7 +238,7 @@ Partial Public Class JLCII
         End If
         ' With both a temperature sensor and an RPM sensor on a standard device type, both K4 pins
         ' are taken. The alarm output is therefore dropped and the adapter hint is shown.
-        If (CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 66 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 96 Or CT = MD322V Or CT = 102 Or CT = 103 Or CT = 106) And tempsensor <> "none" And rpmSENSOR.Value <> 0 And TWIbus = False Then
+        If (CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 66 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 96 Or CT = 101 Or CT = 102 Or CT = 103 Or CT = 106) And tempsensor <> "none" And rpmSENSOR.Value <> 0 And TWIbus = False Then
             outalarm = 0
             rpmSENSEtype = 2
             AdapterNeeded.BackColor = Color.Orange
@@ -275,7 +275,7 @@ Partial Public Class JLCII
                 VoltageBox.Visible = False
             End If
         End If
-        If (CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 66 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 96 Or CT = MD322V Or CT = 102 Or CT = 103 Or CT = 106) And (tempsensor = "Volt+digiTmp" And rpmSENSOR.Value = 0 And TWIbus = False) Then
+        If (CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 66 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 96 Or CT = 101 Or CT = 102 Or CT = 103 Or CT = 106) And (tempsensor = "Volt+digiTmp" And rpmSENSOR.Value = 0 And TWIbus = False) Then
             K41text.Text = "digital temperature sensor(s)"
             AdapterNeeded.BackColor = Color.Orange
             AdapterNeeded.Enabled = True
@@ -290,7 +290,7 @@ Partial Public Class JLCII
             VoltageBox.Visible = False
         End If
         ' More than one alarm line on a standard device type also needs the adapter.
-        If (CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 66 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 96 Or CT = MD322V Or CT = 102 Or CT = 103 Or CT = 106) And ((alarmlin > 1) And TWIbus = False) Then
+        If (CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 66 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 96 Or CT = 101 Or CT = 102 Or CT = 103 Or CT = 106) And ((alarmlin > 1) And TWIbus = False) Then
             AdapterNeeded.BackColor = Color.Orange
             AdapterNeeded.Enabled = True
             AdapterNeeded.Visible = True
@@ -368,7 +368,7 @@ Partial Public Class JLCII
         End If
         ' TWIbus is set only after the sensor and adapter blocks have run, so BID does not
         ' suppress them in this pass.
-        If (CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 66 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 96 Or CT = MD322V Or CT = 102 Or CT = 103 Or CT = 106) _
+        If (CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 66 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 96 Or CT = 101 Or CT = 102 Or CT = 103 Or CT = 106) _
         And tempsensor = "BID" Then
             K42text.Text = "BID chip (SCL)"
             TWIbus = True
@@ -398,7 +398,7 @@ Partial Public Class JLCII
         Else
             IFmsgSent2 = False
         End If
-        If (CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 66 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 96 Or CT = MD322V Or CT = 102 Or CT = 103 Or CT = 106) And tempsensor = "Pitot" Then
+        If (CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 66 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 96 Or CT = 101 Or CT = 102 Or CT = 103 Or CT = 106) And tempsensor = "Pitot" Then
             If IFmsgSent3 = False Then
                 IFmsgSent3 = True
             End If
@@ -415,7 +415,7 @@ Partial Public Class JLCII
         lastCOM = COMuse
         ' For 63, 73, 163, 173 and 93, S.BUS2 is left out here; the block below reports its
         ' interface for 63, 73 and 82.
-        If ((CT = 60 Or CT = 61 Or CT = 62 Or CT = 66 Or CT = 71 Or CT = 72 Or CT = 76 Or CT = 81 Or CT = 82 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 166 Or CT = 171 Or CT = 172 Or CT = 176 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 96 Or CT = MD322V Or CT = 102 Or CT = 106) And COMuse <> "-") _
+        If ((CT = 60 Or CT = 61 Or CT = 62 Or CT = 66 Or CT = 71 Or CT = 72 Or CT = 76 Or CT = 81 Or CT = 82 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 166 Or CT = 171 Or CT = 172 Or CT = 176 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 96 Or CT = 101 Or CT = 102 Or CT = 106) And COMuse <> "-") _
         Or ((CT = 63 Or CT = 73 Or CT = 163 Or CT = 173 Or CT = 93) And COMuse <> "-" And COMuse <> "S.BUS2") Then
             If CT < 90 And COMuse <> "OF livestream" And COMuse <> "Unidisplay" And COMuse <> "S.BUS2" And IFmsgSent = False Then
                 MsgBox("Sie benötigen das Telemetriekabel SM#2556 oder ein selbstgemachtes auf Basis des SM#2401." + vbLf + "--------------------------------------------------------------------------------------" + vbLf + "You need the telemetry cable SM#2556 or a self-made one based on the SM#2401.")
@@ -511,7 +511,7 @@ Partial Public Class JLCII
                 Case "JETI EX"
                     COMtext.Text = "JETI EX telemetry or box directly connected"
                     ' The config selector and slot list are shown only for these device types.
-                    If CT = 61 Or CT = 71 Or CT = 161 Or CT = 171 Or CT = 91 Or CT = MD322V Then
+                    If CT = 61 Or CT = 71 Or CT = 161 Or CT = 171 Or CT = 91 Or CT = 101 Then
                         JETIEXconf.Visible = True
                         JETIEXconf.Text = JeConf
                         Labeljetiexconf.Visible = True

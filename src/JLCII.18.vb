@@ -287,7 +287,7 @@ Partial Public Class JLCII
             If CT = 81 Or CT = 82 Then helpbox.Text = "Motorstrom-Kalibrator, um eine Abweichung des Stromsensors C200 auszugleichen." & vbNewLine _
             & vbLf & "Wirkt auf I-Motor und, über die Berechnung in JLog, auf Capacity(mAh)."
 
-            If CT > 89 And CT < MD322 Or CT > 99 And CT < 110 Then helpbox.Text = "Kalibrator, um eine Abweichung der Messungen, I-Motor, Capacity(mAh), eines KOSMIK oder Graupner/SJ BLC+T auszugleichen." & vbNewLine _
+            If CT > 89 And CT < 100 Or CT > 99 And CT < 110 Then helpbox.Text = "Kalibrator, um eine Abweichung der Messungen, I-Motor, Capacity(mAh), eines KOSMIK oder Graupner/SJ BLC+T auszugleichen." & vbNewLine _
             & vbLf & "Wirkt gleichermaßen auf I-Motor und Capacity(mAh)."
 
         End If
@@ -306,7 +306,7 @@ Partial Public Class JLCII
             If CT = 81 Or CT = 82 Then helpbox.Text = "Motor current calibrator to compensate a deviation of the current sensor C200." & vbNewLine _
             & vbLf & "Acts on I-Motor and, by calculation in JLog, on Capacity(mAh)."
 
-            If CT > 89 And CT < MD322 Or CT > 99 And CT < 110 Then helpbox.Text = "Calibrator to compensate deviation of measurements, I-Motor, Capacity(mAh), by a KOSMIK or a Grauper/SJ BLC+T." & vbNewLine _
+            If CT > 89 And CT < 100 Or CT > 99 And CT < 110 Then helpbox.Text = "Calibrator to compensate deviation of measurements, I-Motor, Capacity(mAh), by a KOSMIK or a Grauper/SJ BLC+T." & vbNewLine _
             & vbLf & "Acts equally on I-Motor and Capacity(mAh)."
 
         End If
@@ -327,7 +327,7 @@ Partial Public Class JLCII
             If CT = 81 Or CT = 82 Then helpbox.Text = "Motorstrom-Kalibrator, um eine Abweichung des Stromsensors C200 auszugleichen." & vbNewLine _
             & vbLf & "Wirkt auf I-Motor und, über die Berechnung in JLog, auf Capacity(mAh)."
 
-            If CT > 89 And CT < MD322 Or CT > 99 And CT < 110 Then helpbox.Text = "Kalibrator, um eine Abweichung der Messungen, I-Motor, Capacity(mAh), eines KOSMIK oder Graupner/SJ BLC+T auszugleichen." & vbNewLine _
+            If CT > 89 And CT < 100 Or CT > 99 And CT < 110 Then helpbox.Text = "Kalibrator, um eine Abweichung der Messungen, I-Motor, Capacity(mAh), eines KOSMIK oder Graupner/SJ BLC+T auszugleichen." & vbNewLine _
                 & vbLf & "Wirkt gleichermaßen auf I-Motor und Capacity(mAh)."
 
         End If
@@ -346,7 +346,7 @@ Partial Public Class JLCII
             If CT = 81 Or CT = 82 Then helpbox.Text = "Motor current calibrator to compensate a deviation of the current sensor C200." & vbNewLine _
             & vbLf & "Acts on I-Motor and, by calculation in JLog, on Capacity(mAh)."
 
-            If CT > 89 And CT < MD322 Or CT > 99 And CT < 110 Then helpbox.Text = "Calibrator to compensate deviation of measurements, I-Motor, Capacity(mAh), by a KOSMIK or a Grauper/SJ BLC+T." & vbNewLine _
+            If CT > 89 And CT < 100 Or CT > 99 And CT < 110 Then helpbox.Text = "Calibrator to compensate deviation of measurements, I-Motor, Capacity(mAh), by a KOSMIK or a Grauper/SJ BLC+T." & vbNewLine _
             & vbLf & "Acts equally on I-Motor and Capacity(mAh)."
 
         End If

@@ -161,7 +161,7 @@ Partial Public Class JLCII
         ' the hardware: 60s JLog2 JIVE, 160s JLog2.5 JIVE, 90s KOSMIK, 100s BLC+T, 70s and 170s
         ' Castle Creations. The last digit gives the protocol: 0 base, 1 JETI EX, 2 HoTTv4, 3
         ' S.BUS2, 4 HiTec, 5 SPEKTRUM, 6 JR. For example, "JLog2.5 KOSMIK HoTTv4" gives 92. C200
-        ' uses 81 for HoTTv4 and 82 for S.BUS2, and BLC+T JETI EX takes MD322V. Text that matches
+        ' uses 81 for HoTTv4 and 82 for S.BUS2, and BLC+T JETI EX takes 101. Text that matches
         ' no case leaves CT as set above, which is 99 unless readCT is True.
         Select Case JLog2select.Text
             Case "--------------------"
@@ -208,9 +208,7 @@ Partial Public Class JLCII
                 Sdescriptor.Text = "R101: Graupner/SJ BLC+T with JETI EX telemetry.  Also supported: OpenFormat live stream"
                 Telemetry.Text = "JETI EX"
                 COMuse = "JETI EX"
-                ' This variant takes its code from MD322V rather than a literal. The code lists
-                ' below name MD322V and MD322 explicitly, so they must be kept in step with it.
-                CT = (MD322V)
+                CT = (101)
 
             Case "JLog2 4.0.0 JIVE HoTTv4"   'JLog II
                 Sdescriptor.Text = "R62: Kontronik JIVE with HoTTv4 telemetry.  Also supported: OpenFormat live stream"
@@ -432,9 +430,9 @@ Partial Public Class JLCII
         End If
 
         ' External temperature sensors are enabled only for codes 60-64 and 66 (JLog2 JIVE),
-        ' 160-164 and 166 (JLog2.5 JIVE) and 90-94 and 96 (KOSMIK), plus MD322V, 102-104 and 106.
+        ' 160-164 and 166 (JLog2.5 JIVE) and 90-94 and 96 (KOSMIK), plus 101-104 and 106.
         ' SPEKTRUM, Castle Creations, C200 and 99 force "none" and disable both lists.
-        If (CT <> 60) And (CT <> 61) And (CT <> 62) And (CT <> 63) And (CT <> 64) And (CT <> 66) And (CT <> 160) And (CT <> 161) And (CT <> 162) And (CT <> 163) And (CT <> 164) And (CT <> 166) And (CT <> 90) And (CT <> 91) And (CT <> 92) And (CT <> 93) And (CT <> 94) And (CT <> 96) And (CT <> MD322V) And (CT <> 102) And (CT <> 103) And (CT <> 104) And (CT <> 106) Then
+        If (CT <> 60) And (CT <> 61) And (CT <> 62) And (CT <> 63) And (CT <> 64) And (CT <> 66) And (CT <> 160) And (CT <> 161) And (CT <> 162) And (CT <> 163) And (CT <> 164) And (CT <> 166) And (CT <> 90) And (CT <> 91) And (CT <> 92) And (CT <> 93) And (CT <> 94) And (CT <> 96) And (CT <> 101) And (CT <> 102) And (CT <> 103) And (CT <> 104) And (CT <> 106) Then
             ExtTempSensors.Text = "none"
             ExtTempSensors_reduced.Text = "none"
             ExtTempSensors.Enabled = False
@@ -534,14 +532,14 @@ Partial Public Class JLCII
                     HSS = 0
                     ExtTempSensors.Visible = True
                 End If
-            ElseIf (((CT < (70) Or (CT > (MD322) And CT < (170))) Or (CT > 89 And CT < MD322)) And CT <> 65 And CT <> 165 And CT <> (95) And CT <> (105)) Then
+            ElseIf (((CT < (70) Or (CT > (100) And CT < (170))) Or (CT > 89 And CT < 100)) And CT <> 65 And CT <> 165 And CT <> (95) And CT <> (105)) Then
                 tempsensorsused.Visible = True
                 ExtTempSensors.Visible = True
             End If
 
             ' The rpm sensor controls are left out for HiTec (last digit 4) and SPEKTRUM (last
-            ' digit 5) codes. The ranges split at MD322 the same way as the test above.
-            If ((CT < (70) And CT <> (64) And CT <> (65)) Or (CT > (MD322) And CT < (107) And CT <> (104) And CT <> (105)) Or (CT > (MD322) And CT < (170) And CT <> (104) And CT <> (105) And CT <> (164) And CT <> (165)) Or (CT > 89 And CT < MD322 And CT <> (94) And CT <> (95))) Then
+            ' digit 5) codes. The ranges split at 100 the same way as the test above.
+            If ((CT < (70) And CT <> (64) And CT <> (65)) Or (CT > (100) And CT < (107) And CT <> (104) And CT <> (105)) Or (CT > (100) And CT < (170) And CT <> (104) And CT <> (105) And CT <> (164) And CT <> (165)) Or (CT > 89 And CT < 100 And CT <> (94) And CT <> (95))) Then
                 rpmsensorused.Visible = True '**************************************************VT
                 rpmSENSOR.Visible = True
                 Label41.Visible = True
@@ -563,8 +561,8 @@ Partial Public Class JLCII
             End If
 
             ' The mAh pre-warning button appears only for 60, 61, 160, 161, 90 and 91, for Castle
-            ' Creations JETI EX (71, 171), and for MD322 and MD322V.
-            If (CT = (60) Or CT = (61) Or CT = (71) Or CT = (160) Or CT = (161) Or CT = (171) Or CT = (90) Or CT = (91) Or CT = (MD322) Or CT = (MD322V)) Then 'activate user selectable mAh preset for which Jeti is necessary anyway
+            ' Creations JETI EX (71, 171), and for 100 and 101.
+            If (CT = (60) Or CT = (61) Or CT = (71) Or CT = (160) Or CT = (161) Or CT = (171) Or CT = (90) Or CT = (91) Or CT = (100) Or CT = (101)) Then 'activate user selectable mAh preset for which Jeti is necessary anyway
                 mAhPreWarnButton.Visible = True
             Else
                 mAhPreWarnButton.Visible = False

@@ -401,7 +401,7 @@ Partial Class JLCII
         '
         'jlogselector
         '
-        Me.jlogselector.BackColor = System.Drawing.Color.FromArgb(CType(CType(Me.SDmeas,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.jlogselector.BackColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
         Me.jlogselector.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.jlogselector.FormattingEnabled = True
         Me.jlogselector.Items.AddRange(New Object() {"-none selected-", "JLog2 4.0.0 JIVE *base*", "JLog2.5 JIVE *base*", "JLog2.5 KOSMIK *base*", "JLog2.5 Graupner/SJ BLC+T *base*", "JLog2 4.0.0 JIVE JETI-EX /pw", "JLog2.5 JIVE JETI-EX /pw", "JLog2.5 KOSMIK JETI-EX /pw", "JLog2.5 Graupner/SJ BLC+T JETI-EX /pw", "JLog2 4.0.0 JIVE HoTTv4", "JLog2.5 JIVE HoTTv4", "JLog2.5 KOSMIK HoTTv4", "JLog2.5 Graupner/SJ BLC+T HoTTv4", "JLog2 4.0.0 JIVE Futaba(S.BUS2)", "JLog2.5 JIVE Futaba(S.BUS2)", "JLog2.5 KOSMIK Futaba(S.BUS2)", "JLog2.5 Graupner/SJ BLC+T Futaba(S.BUS2)", "JLog2 4.0.0 JIVE HiTec", "JLog2.5 JIVE HiTec", "JLog2.5 KOSMIK HiTec", "JLog2.5 Graupner/SJ BLC+T HiTec", "JLog2 4.0.0 JIVE SPEKTRUM", "JLog2.5 JIVE SPEKTRUM", "JLog2.5 KOSMIK SPEKTRUM", "JLog2.5 Graupner/SJ BLC+T SPEKTRUM", "JLog2 4.0.0 JIVE JR,MPX,JETIv1,Unidisplay", "JLog2.5 JIVE JR,MPX,JETIv1,Unidisplay", "JLog2.5 KOSMIK JR,MPX,JETIv1,Unidisplay", "JLog2.5 Graupner/SJ BLC+T JR,MPX,JETIv1,Unidisplay", "JLog2 4.0.0 Castle Creations JETI-EX /pw", "JLog2 4.0.0 Castle Creations HoTTv4", "JLog2 4.0.0 Castle Creations Futaba(S.BUS2)", "JLog2 4.0.0 Castle Creations HiTec", "JLog2 4.0.0 Castle Creations SPEKTRUM", "JLog2 4.0.0 Castle Creations JR,MPX,JETIv1,Unidisplay", "JLog2 4.0.0 C200 current sensor HoTTv4", "JLog2 4.0.0 C200 current sensor Futaba(S.BUS2)"})
@@ -686,13 +686,13 @@ Partial Class JLCII
         '
         Me.Label95.Location = New System.Drawing.Point(0,0)
         Me.Label95.Name = "Label95"
-        Me.Label95.Size = New System.Drawing.Size(Me.MD322,23)
+        Me.Label95.Size = New System.Drawing.Size(100,23)
         Me.Label95.TabIndex = 363
         '
         'BaudrateCorr
         '
         Me.BaudrateCorr.BackColor = System.Drawing.SystemColors.ControlLightLight
-        Me.BaudrateCorr.ForeColor = System.Drawing.Color.FromArgb(CType(CType(Me.SDmeas,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.BaudrateCorr.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
         Me.BaudrateCorr.Location = New System.Drawing.Point(179, 197)
         Me.BaudrateCorr.Maximum = New Decimal(New Integer() {7, 0, 0, 0})
         Me.BaudrateCorr.Minimum = New Decimal(New Integer() {7, 0, 0, -2147483648})
@@ -706,7 +706,7 @@ Partial Class JLCII
         '
         Me.Label96.AutoSize = True
         Me.Label96.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label96.ForeColor = System.Drawing.Color.FromArgb(CType(CType(Me.SDmeas,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.Label96.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
         Me.Label96.Location = New System.Drawing.Point(91, 204)
         Me.Label96.Name = "Label96"
         Me.Label96.Size = New System.Drawing.Size(87, 12)
@@ -715,7 +715,7 @@ Partial Class JLCII
         '
         'Tselect
         '
-        Me.Tselect.BackColor = System.Drawing.Color.FromArgb(CType(CType(Me.SDmeas,Byte),Integer), CType(CType(192,Byte),Integer), CType(CType(128,Byte),Integer))
+        Me.Tselect.BackColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(192,Byte),Integer), CType(CType(128,Byte),Integer))
         Me.Tselect.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Tselect.FormattingEnabled = True
         Me.Tselect.Items.AddRange(New Object() {"JLog1", "JLog2", "[CMT]", "[DEV]"})
@@ -727,7 +727,7 @@ Partial Class JLCII
         '
         'V1select
         '
-        Me.V1select.BackColor = System.Drawing.Color.FromArgb(CType(CType(Me.SDmeas,Byte),Integer), CType(CType(192,Byte),Integer), CType(CType(128,Byte),Integer))
+        Me.V1select.BackColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(192,Byte),Integer), CType(CType(128,Byte),Integer))
         Me.V1select.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.V1select.FormattingEnabled = True
         Me.V1select.Items.AddRange(New Object() {"2.4 ... 2.6[n]", "2.7[1], 2.8", "2.81, 2.82"})
@@ -739,7 +739,7 @@ Partial Class JLCII
         '
         'V2select
         '
-        Me.V2select.BackColor = System.Drawing.Color.FromArgb(CType(CType(Me.SDmeas,Byte),Integer), CType(CType(192,Byte),Integer), CType(CType(128,Byte),Integer))
+        Me.V2select.BackColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(192,Byte),Integer), CType(CType(128,Byte),Integer))
         Me.V2select.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.V2select.FormattingEnabled = True
         Me.V2select.Items.AddRange(New Object() {"3.1", "3.2, 3.2.1", "3.2.2"})
@@ -751,7 +751,7 @@ Partial Class JLCII
         '
         'JLog2select
         '
-        Me.JLog2select.BackColor = System.Drawing.Color.FromArgb(CType(CType(Me.SDmeas,Byte),Integer), CType(CType(192,Byte),Integer), CType(CType(128,Byte),Integer))
+        Me.JLog2select.BackColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(192,Byte),Integer), CType(CType(128,Byte),Integer))
         Me.JLog2select.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.JLog2select.FormattingEnabled = True
         Me.JLog2select.Items.AddRange(New Object() {"none selected", "--------------------", "JLog2 4.0.0 JIVE JETI-EX /pw", "JLog2 4.0.0 Castle Creations JETI-EX /pw", "JLog2 4.0.0 JIVE HoTTv4", "JLog2 4.0.0 Castle Creations HoTTv4", "JLog2 4.0.0 JIVE Futaba(S.BUS2)", "JLog2 4.0.0 Castle Creations Futaba(S.BUS2)", "JLog2 4.0.0 JIVE HiTec", "JLog2 4.0.0 Castle Creations HiTec", "JLog2 4.0.0 JIVE SPEKTRUM", "JLog2 4.0.0 Castle Creations SPEKTRUM", "JLog2 4.0.0 JIVE JR,MPX,JETIv1,Unidisplay", "JLog2 4.0.0 Castle Creations JR,MPX,JETIv1,Unidisplay", "JLog2 4.0.0 C200 current sensor HoTTv4", "JLog2 4.0.0 C200 current sensor Futaba(S.BUS2)", "--------------------", "JLog2.5 JIVE JETI-EX /pw", "JLog2.5 Castle Creations JETI-EX /pw", "JLog2.5 KOSMIK JETI-EX /pw", "JLog2.5 Graupner/SJ BLC+T JETI-EX /pw", "JLog2.5 JIVE HoTTv4", "JLog2.5 Castle Creations HoTTv4", "JLog2.5 KOSMIK HoTTv4", "JLog2.5 Graupner/SJ BLC+T HoTTv4", "JLog2.5 JIVE Futaba(S.BUS2)", "JLog2.5 Castle Creations Futaba(S.BUS2)", "JLog2.5 KOSMIK Futaba(S.BUS2)", "JLog2.5 Graupner/SJ BLC+T Futaba(S.BUS2)", "JLog2.5 JIVE HiTec", "JLog2.5 Castle Creations HiTec", "JLog2.5 KOSMIK HiTec", "JLog2.5 Graupner/SJ BLC+T HiTec", "JLog2.5 JIVE SPEKTRUM", "JLog2.5 Castle Creations SPEKTRUM", "JLog2.5 KOSMIK SPEKTRUM", "JLog2.5 Graupner/SJ BLC+T SPEKTRUM", "JLog2.5 JIVE JR,MPX,JETIv1,Unidisplay", "JLog2.5 Castle Creations JR,MPX,JETIv1,Unidisplay", "JLog2.5 KOSMIK JR,MPX,JETIv1,Unidisplay", "JLog2.5 Graupner/SJ BLC+T JR,MPX,JETIv1,Unidisplay"})
@@ -775,7 +775,7 @@ Partial Class JLCII
         '
         'JLog20select
         '
-        Me.JLog20select.BackColor = System.Drawing.Color.FromArgb(CType(CType(Me.SDmeas,Byte),Integer), CType(CType(192,Byte),Integer), CType(CType(128,Byte),Integer))
+        Me.JLog20select.BackColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(192,Byte),Integer), CType(CType(128,Byte),Integer))
         Me.JLog20select.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.JLog20select.FormattingEnabled = True
         Me.JLog20select.Items.AddRange(New Object() {"      ----", "V (V4T0)"})
@@ -787,7 +787,7 @@ Partial Class JLCII
         '
         'V20select
         '
-        Me.V20select.BackColor = System.Drawing.Color.FromArgb(CType(CType(Me.SDmeas,Byte),Integer), CType(CType(192,Byte),Integer), CType(CType(128,Byte),Integer))
+        Me.V20select.BackColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(192,Byte),Integer), CType(CType(128,Byte),Integer))
         Me.V20select.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.V20select.FormattingEnabled = True
         Me.V20select.Items.AddRange(New Object() {"3.2.2"})
@@ -842,7 +842,7 @@ Partial Class JLCII
         'PictureBox14
         '
         Me.PictureBox14.Image = CType(resources.GetObject("PictureBox14.Image"), System.Drawing.Image)
-        Me.PictureBox14.Location = New System.Drawing.Point(193, Me.JBTL)
+        Me.PictureBox14.Location = New System.Drawing.Point(193, 254)
         Me.PictureBox14.Name = "PictureBox14"
         Me.PictureBox14.Size = New System.Drawing.Size(562, 169)
         Me.PictureBox14.TabIndex = 289

@@ -284,7 +284,7 @@ Partial Public Class JLCII
         Telemetry_reduced3.Size = New System.Drawing.Size(88, 21)
         Telemetry_reduced3.TabIndex = 339
         PictureBox22.Image = CType(resources.GetObject("PictureBox22.Image"), System.Drawing.Image)
-        PictureBox22.Location = New System.Drawing.Point(86, JBTL)
+        PictureBox22.Location = New System.Drawing.Point(86, 254)
         PictureBox22.Name = "PictureBox22"
         PictureBox22.Size = New System.Drawing.Size(669, 169)
         PictureBox22.TabIndex = 340
@@ -351,7 +351,7 @@ Partial Public Class JLCII
         Label33.Text = "digital temperature" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "sensors DS18B20"
         MinSpeed.BackColor = System.Drawing.SystemColors.ControlLightLight
         MinSpeed.Location = New System.Drawing.Point(594, 228)
-        MinSpeed.Maximum = New Decimal(New Integer() {SDmeas, 0, 0, 0})
+        MinSpeed.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
         MinSpeed.Name = "MinSpeed"
         MinSpeed.ReadOnly = True
         MinSpeed.Size = New System.Drawing.Size(44, 20)

@@ -9,7 +9,7 @@ Partial Public Class JLCII
     Private Sub JLTS()
         Dim a As Color
         jlogtypeselected = JLog2select.Visible And CT <> 99
-        If jlogtypeselected Then a = SystemColors.Window Else a = Color.FromArgb(SDmeas, 192, 128)
+        If jlogtypeselected Then a = SystemColors.Window Else a = Color.FromArgb(255, 192, 128)
         Tselect.BackColor = a
         V2select.BackColor = a
         JLog2select.BackColor = a

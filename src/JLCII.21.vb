@@ -92,9 +92,9 @@ Partial Public Class JLCII
     End Sub
     Private Sub Expert2_Click(sender As Object, e As EventArgs) Handles Expert2.Click
         ' And binds tighter than Or, so this reads as three ranges: 60 to 69, 160 to 169, and 90
-        ' up to MD322 - 1 (99). For any other CT the click does nothing and the Expert2/Standard2
+        ' up to 99. For any other CT the click does nothing and the Expert2/Standard2
         ' pair stays as it is.
-        If CT > 59 And CT < 70 Or CT > 159 And CT < 170 Or CT > 89 And CT < MD322 Then
+        If CT > 59 And CT < 70 Or CT > 159 And CT < 170 Or CT > 89 And CT < 100 Then
             Expert2.Visible = False
             Standard2.Visible = True
         End If

@@ -192,7 +192,7 @@ Partial Public Class JLCII
             w19k2csaved = False
             ExtTempSensors.Enabled = True
             ExtTempSensors_reduced.Enabled = True
-            If ((ExtTempSensors.Text = "analog") Or CT = 1 Or CT = 23 Or CT = 16 Or CT = 6 Or CT = 8 Or CT = 180 Or CT = MD322V Or CT = 210 Or CT = 211 Or CT = 212 Or CT = 214) Then
+            If ((ExtTempSensors.Text = "analog") Or CT = 1 Or CT = 23 Or CT = 16 Or CT = 6 Or CT = 8 Or CT = 180 Or CT = 101 Or CT = 210 Or CT = 211 Or CT = 212 Or CT = 214) Then
                 ExtTemp1.Enabled = True
                 Voltage0.Enabled = True
                 Voltage00.Enabled = True

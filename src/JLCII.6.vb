@@ -11,12 +11,12 @@ Partial Public Class JLCII
     Private Sub showline()
 
 
-        If CT = 60 Or CT = 61 Or CT = 71 Or CT = 160 Or CT = 161 Or CT = 171 Or CT = 90 Or CT = 91 Or CT = MD322V Then
+        If CT = 60 Or CT = 61 Or CT = 71 Or CT = 160 Or CT = 161 Or CT = 171 Or CT = 90 Or CT = 91 Or CT = 101 Then
             mAhPreWarnButton.Visible = True
         Else
             mAhPreWarnButton.Visible = False
         End If
-        If CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 66 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 96 Or CT = MD322V Or CT = 102 Or CT = 103 Or CT = 106 Then
+        If CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 66 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 166 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 96 Or CT = 101 Or CT = 102 Or CT = 103 Or CT = 106 Then
             Label46.Text = "Temp/Volt|Speed|BID"
         Else
             Label46.Text = "Temp Sensor"
@@ -651,7 +651,7 @@ Partial Public Class JLCII
         showphold = CT
 
         ' usepushkey = 0 : ext push key function muss be on PP = 0 : (push = log o on)
-        If (CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = MD322V Or CT = 102 Or CT = 103 Or CT = 106) And tempsensor = "Pitot" Then
+        If (CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 101 Or CT = 102 Or CT = 103 Or CT = 106) And tempsensor = "Pitot" Then
             showphold = CT
             ' Pitot on the listed CT values overrides any TWIbus value: pcflag = 5 + 1 when
             ' PitotRange is checked + 2 when PitotBridge is checked. Both unchecked gives 5, both
@@ -766,7 +766,7 @@ Partial Public Class JLCII
             Else
                 ' CT 106 is in the Pitot list that sets pcflag 5 to 8, but it is not in this list,
                 ' so its line carries showphold without the speed limits.
-                If CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = MD322V Or CT = 102 Or CT = 103 Then
+                If CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 101 Or CT = 102 Or CT = 103 Then
                     confline = baud.ToString _
                         + "," + smodedef.ToString _
                         + "," + extetelem.ToString _
@@ -917,7 +917,7 @@ Partial Public Class JLCII
                         & "," & pcflagval.ToString
 
                 Else
-                    If CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = MD322V Or CT = 102 Or CT = 103 Then
+                    If CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 101 Or CT = 102 Or CT = 103 Then
                         confline = baud.ToString _
                             + "," + smodedef.ToString _
                             + "," + extetelem.ToString _
@@ -1072,7 +1072,7 @@ Partial Public Class JLCII
 
 
                 Else
-                    If CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = MD322V Or CT = 102 Or CT = 103 Then
+                    If CT = 60 Or CT = 61 Or CT = 62 Or CT = 63 Or CT = 160 Or CT = 161 Or CT = 162 Or CT = 163 Or CT = 90 Or CT = 91 Or CT = 92 Or CT = 93 Or CT = 101 Or CT = 102 Or CT = 103 Then
                         confline = baud.ToString _
                             + "," + smodedef.ToString _
                             + "," + extetelem.ToString _

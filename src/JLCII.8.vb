@@ -56,7 +56,7 @@ Partial Public Class JLCII
                         End If
                     Case 1
                         smode = Val(tempstr)
-                        smodeline = smode And JBTL
+                        smodeline = smode And &HFE
                         If smodeline > &H7F Then
                             ' Bits 1–6 of the masked value hold the calibration magnitude and bit
                             ' 7 its sign. Example: &H8A → (138 And 126) >> 1 = 5, bit 7 set → -5.
@@ -454,7 +454,7 @@ Partial Public Class JLCII
                         End If
                         ' JETI EX only relabels the two Telemetry boxes. The other telemetry
                         ' labels keep whatever they showed before.
-                        If (tempoer = 1 And (CT = 61 Or CT = 71 Or CT = 161 Or CT = 171 Or CT = 91 Or CT = MD322V)) Then
+                        If (tempoer = 1 And (CT = 61 Or CT = 71 Or CT = 161 Or CT = 171 Or CT = 91 Or CT = 101)) Then
                             Telemetry.Text = "JETI EX"
                             Telemetry_CC.Text = "JETI EX"
                             COMuse = "JETI EX"
