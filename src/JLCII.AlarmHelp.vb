@@ -60,11 +60,10 @@ Partial Public Class JLCII
     End Sub
 
     ''' <summary>
-    ''' Despite its name this runs on every BackColor change of ClearAlarms, not on a value change
-    ''' or a click. It can therefore fire whenever the button's frame or colour is changed
-    ''' elsewhere.
+    ''' This runs on every BackColor change of ClearAlarms, not on a click. It can therefore fire
+    ''' whenever the button's frame or colour is changed elsewhere.
     ''' </summary>
-    Private Sub ClearAlarms_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearAlarms.BackColorChanged
+    Private Sub ClearAlarms_BackColorChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearAlarms.BackColorChanged
         'ist nötig, da durch Rahmenänderungen auslöst
 
         If selb4() Then Exit Sub

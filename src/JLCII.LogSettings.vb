@@ -490,7 +490,7 @@ Partial Public Class JLCII
 
     '---------------------------------------------------------------------------------------------------------------
     'Checkbox usegear
-    Private Sub gearbutton_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gearbutton.CheckedChanged
+    Private Sub gearbutton_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gearbutton.CheckedChanged
         If selb4() Then Exit Sub
         ' CheckState converts to Boolean. Unchecked gives False, while Checked and Indeterminate
         ' both give True.
@@ -524,7 +524,7 @@ Partial Public Class JLCII
 
     '----------------------------------------------------------------------------------------------
     'Checkbox use ratio
-    Private Sub ratiobutton_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ratiobutton.CheckedChanged
+    Private Sub ratiobutton_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ratiobutton.CheckedChanged
         If selb4() Then Exit Sub
         If ratiobutton.CheckState Then
             usegear = False
@@ -555,7 +555,7 @@ Partial Public Class JLCII
 
     '------------------------------------------------------------------------------------------------------------------
     'Checkbox LogStop
-    Private Sub LogStop_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogStop.CheckedChanged
+    Private Sub LogStop_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogStop.CheckedChanged
         If selb4() Then Exit Sub
 
         ' The CheckState enum is stored as its value: 0 unchecked, 1 checked, 2 indeterminate.
@@ -575,7 +575,7 @@ Partial Public Class JLCII
 
     '---------------------------------------------------------------------
     'Checkbox Reset
-    Private Sub Reset_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reset.CheckedChanged
+    Private Sub Reset_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reset.CheckedChanged
         If selb4() Then Exit Sub
         logreset = Reset.CheckState
         showline()

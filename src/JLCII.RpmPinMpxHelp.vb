@@ -178,7 +178,7 @@ Partial Public Class JLCII
     End Sub
 
 
-    Private Sub K41text_Mousehover(sender As System.Object, e As System.EventArgs) Handles K43text.MouseHover
+    Private Sub K43text_Mousehover(sender As System.Object, e As System.EventArgs) Handles K43text.MouseHover
         If language = "DE" Then
             helpbox.Text = "Zeigt die Nutzung des Anschlusses K43 an."
         End If
@@ -187,7 +187,7 @@ Partial Public Class JLCII
         End If
     End Sub
 
-    Private Sub K41text_Mouseup(sender As System.Object, e As System.EventArgs) Handles K43text.MouseUp
+    Private Sub K43text_Mouseup(sender As System.Object, e As System.EventArgs) Handles K43text.MouseUp
         If language = "DE" Then
             helpbox.Text = "Zeigt die Nutzung des Anschlusses K43 an."
         End If
@@ -218,7 +218,7 @@ Partial Public Class JLCII
         End If
     End Sub
 
-    Private Sub K43text_Mousehover(sender As System.Object, e As System.EventArgs) Handles K41text.MouseHover
+    Private Sub K41text_Mousehover(sender As System.Object, e As System.EventArgs) Handles K41text.MouseHover
         If language = "DE" Then
             helpbox.Text = "Zeigt die Nutzung des Anschlusses K41 an."
         End If
@@ -227,7 +227,7 @@ Partial Public Class JLCII
         End If
     End Sub
 
-    Private Sub K43text_Mouseup(sender As System.Object, e As System.EventArgs) Handles K41text.MouseUp
+    Private Sub K41text_Mouseup(sender As System.Object, e As System.EventArgs) Handles K41text.MouseUp
         If language = "DE" Then
             helpbox.Text = "Zeigt die Nutzung des Anschlusses K41 an."
         End If
