@@ -75,9 +75,6 @@ Partial Public Class JLCII
                 Telemetry_reduced3.Visible = True
         End Select
 
-        Dim ua As Color
-        Dim ub As Integer
-
     End Sub
 
 End Class

@@ -14,8 +14,6 @@ Partial Public Class JLCII
     ''' </summary>
     Private Sub FTDIbaudrate_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FTDIbaudrate.SelectedIndexChanged
 
-        Dim bguser4 As Color
-
         ' Leaves the selection unapplied until a JLog type has been chosen; selb4 has already
         ' shown the message.
         If selb4() Then Exit Sub
@@ -244,8 +242,6 @@ Partial Public Class JLCII
 
 
     Private Sub jlogselector_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles jlogselector.SelectedIndexChanged
-
-        Dim bguser4 As Color
 
     End Sub
 

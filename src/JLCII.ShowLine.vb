@@ -396,8 +396,6 @@ Partial Public Class JLCII
                 Dim rvfI As Integer
 
                 rvfI = rvfD
-                Dim rats As String
-                rats = ratval.ToString
                 If rviF > 0 Then
                     R1.Value = rviF
                 End If

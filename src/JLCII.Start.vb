@@ -24,8 +24,6 @@ Partial Public Class JLCII
         MessageBox.Show(e.ExceptionObject.ToString(), "Ich hau' in'n Sack.. / Houston we have a problem..", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
     End Sub
 
-    'FIELD DECLARATION'
-
     Dim CT As Integer = 99
     Dim CTo As Integer = 0
     Dim ts_lastselection As String = "none"
@@ -188,7 +186,6 @@ Partial Public Class JLCII
     Dim IFmsgSentsbusFc As Boolean = False
     Dim pitotmsg As Boolean = False
 
-    'FIELD
     Dim readselect1 As Boolean = False
     Dim readselect2 As Boolean = False
     Dim besseranders As Boolean = True
@@ -497,7 +494,6 @@ Partial Public Class JLCII
         WebBrowser8.Visible = False
         jlogselector.Visible = False
 
-        'FIELD
         ExtTempSensors_reduced.Text = "none"
         ' Telemetry_reduced and Telemetry_reduced2 are overwritten with "-" further down, so they
         ' end up at "-". Keep that later block after this one, or they start at "Unidisplay".
