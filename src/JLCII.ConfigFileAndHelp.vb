@@ -7,11 +7,10 @@ Partial Public Class JLCII
     ''' </summary>
     Private Sub checkMPX(ByVal mpxvalue As Integer, ByVal s As Integer)
         mpxOK = True
-        Dim j As Integer = 0
         Dim i As Integer
         ' Only the first s entries are checked. With s of zero or less the loop does not run and
         ' mpxOK stays True. s must not exceed the length of mpxsensors2.
-        For i = j To s - 1
+        For i = 0 To s - 1
             ' Entries equal to &H10 are skipped, so they never count as a clash, even when
             ' mpxvalue itself is &H10.
             If mpxsensors2(i) <> &H10 Then
@@ -77,7 +76,7 @@ Partial Public Class JLCII
     ''' </summary>
     Private Sub saveconfig()
 
-        Dim filename, G As String
+        Dim filename, sddrive As String
 
         ' The SD card reminder appears only while popup is 0. saveconfig and readconfig share this
         ' flag, so the reminder is shown once for both.
@@ -98,22 +97,22 @@ Partial Public Class JLCII
 
         '----------------------------------
 
-        G = ""
-        ' As in readconfig, the last ready removable drive found is used. If there is none, G
+        sddrive = ""
+        ' As in readconfig, the last ready removable drive found is used. If there is none, sddrive
         ' stays empty.
         For Each Drive As System.IO.DriveInfo In System.IO.DriveInfo.GetDrives
             If Drive.DriveType = IO.DriveType.Removable Then
                 If Drive.IsReady() Then
-                    G = Drive.Name
+                    sddrive = Drive.Name
                 End If
             End If
         Next Drive
 
-        If G <> "" Then
+        If sddrive <> "" Then
             ' Both the VB current drive and the process working directory are switched to the card
             ' before the dialog is shown.
-            ChDrive(G)
-            System.IO.Directory.SetCurrentDirectory(G)
+            ChDrive(sddrive)
+            System.IO.Directory.SetCurrentDirectory(sddrive)
         End If
         ' -----------------------------------
         SaveCFG.Filter = "JLog [<SD>:\]CONFIG.txt|CONFIG.txt|Textdateien (text files)|*.txt"
@@ -150,7 +149,7 @@ Partial Public Class JLCII
     ''' </summary>
     Private Sub readconfig()
 
-        Dim filename, G As String
+        Dim filename, sddrive As String
 
         ' Shares popup with saveconfig, so the reminder does not repeat after a save.
         If popup = 0 Then
@@ -163,23 +162,23 @@ Partial Public Class JLCII
         ' Cleared before the dialog so that a cancelled dialog or a failed read leaves didread False.
         didread = False
 
-        G = ""
-        ' Every ready removable drive overwrites G, so with several cards present the last one in
-        ' GetDrives order is used. With none, G stays empty and the current directory is left as
+        sddrive = ""
+        ' Every ready removable drive overwrites sddrive, so with several cards present the last one in
+        ' GetDrives order is used. With none, sddrive stays empty and the current directory is left as
         ' it was.
         For Each Drive As System.IO.DriveInfo In System.IO.DriveInfo.GetDrives
             If Drive.DriveType = IO.DriveType.Removable Then
                 If Drive.IsReady() Then
-                    G = Drive.Name
+                    sddrive = Drive.Name
                 End If
             End If
         Next Drive
 
 
-        If G <> "" Then
+        If sddrive <> "" Then
             ' The same switch as in saveconfig happens here, before the open dialog.
-            ChDrive(G)
-            System.IO.Directory.SetCurrentDirectory(G)
+            ChDrive(sddrive)
+            System.IO.Directory.SetCurrentDirectory(sddrive)
         End If
 
         ' Same filter as the save dialog, so the same files can be written and read back.
@@ -806,7 +805,7 @@ Partial Public Class JLCII
         If selb4() Then
         Else
             ' Any state other than Unchecked, Indeterminate included, sets the flag to 1.
-            If CInt(UbecDip.CheckState) <> 0 Then ubecdipflag = 1 Else ubecdipflag = 0
+            If UbecDip.CheckState <> CheckState.Unchecked Then ubecdipflag = 1 Else ubecdipflag = 0
             Call Handle_ClearAlarms()
             Call showline()
         End If

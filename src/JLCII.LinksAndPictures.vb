@@ -7,13 +7,13 @@ Partial Public Class JLCII
     ''' settings back, and the selectors stay orange to ask for a choice.
     ''' </summary>
     Private Sub JLTS()
-        Dim a As Color
+        Dim selectorColor As Color
         jlogtypeselected = JLog2select.Visible And CT <> 99
-        If jlogtypeselected Then a = SystemColors.Window Else a = Color.FromArgb(255, 192, 128)
-        Tselect.BackColor = a
-        V2select.BackColor = a
-        JLog2select.BackColor = a
-        JLog20select.BackColor = a
+        If jlogtypeselected Then selectorColor = SystemColors.Window Else selectorColor = Color.FromArgb(255, 192, 128)
+        Tselect.BackColor = selectorColor
+        V2select.BackColor = selectorColor
+        JLog2select.BackColor = selectorColor
+        JLog20select.BackColor = selectorColor
     End Sub
 
     Private Sub JLog20select_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JLog20select.SelectedIndexChanged
@@ -615,21 +615,16 @@ Partial Public Class JLCII
     ''' SBreg. The button shows the state: red on, grey off.
     ''' </summary>
     Private Sub HoTTbutton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HoTTbutton.Click
-        Dim a As Color
         If HoTT Then HoTTOFF() Else HoTTON()
         showline()
     End Sub
     Private Sub HoTTON()
-        Dim a As Color
-        a = Color.Red
         HoTT = True
-        HoTTbutton.BackColor = a
+        HoTTbutton.BackColor = Color.Red
     End Sub
     Private Sub HoTTOFF()
-        Dim a As Color
-        a = Color.LightGray
         HoTT = False
-        HoTTbutton.BackColor = a
+        HoTTbutton.BackColor = Color.LightGray
     End Sub
     Private Sub HVBECon()
         HVBEC.Visible = True

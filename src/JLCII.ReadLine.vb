@@ -6,10 +6,10 @@ Partial Public Class JLCII
     Inherits System.Windows.Forms.Form
 
     Private Sub readline()
-        Dim counter0, counter1 As Integer
-        Dim hz, hzBU, reb, rebsh, tempoer As Integer
-        counter0 = 0
-        counter1 = 0
+        Dim fieldno, charpos As Integer
+        Dim hz, baudcorr, flagbits, tempoer As Integer
+        fieldno = 0
+        charpos = 0
 
         ' These are hidden and the flags cleared on every read, so a failed read does not leave
         ' stale state on screen.
@@ -28,20 +28,18 @@ Partial Public Class JLCII
         If didread = False Then GoTo schlussendlich
         ' jlogtype must be known before parsing. Fields 0, 2, 10 and 46 branch on it.
         recognize_jlogtype()
-        Dim SeqLog As Boolean = False
+        Dim SerLog As Boolean = False
 
         ' The appended comma terminates the last field. Without it the final value would never
         ' reach the Else branch and would be dropped.
         conflineRead = conflineRead & ","
-        Dim charno As Integer
-        charno = Len(conflineRead) - 1
-        For a = 0 To charno
+        For a = 0 To Len(conflineRead) - 1
             If conflineRead(a) <> "," Then
-                tempstr(counter1) = conflineRead(a)
-                counter1 += 1
+                tempstr(charpos) = conflineRead(a)
+                charpos += 1
             Else
-                counter1 = 0
-                Select Case counter0
+                charpos = 0
+                Select Case fieldno
                     Case 0
                         baud = Val(tempstr)
 
@@ -112,7 +110,7 @@ Partial Public Class JLCII
                                 LOGmode.Text = "(1) CSV"
                             Case &H2
                                 LOGmode.Text = "(2) SER"
-                                SeqLog = True
+                                SerLog = True
                             Case &H8
                                 LOGmode.Text = "(8) JLV"
                         End Select
@@ -205,19 +203,15 @@ Partial Public Class JLCII
                     Case 10
                         ' Field 10 packs two values. Bits 0–2 hold flags, and the high nibble
                         ' holds a signed correction: bit 7 is the sign, bits 4–6 the magnitude.
-                        ' Example: &HB5 gives rebsh = 5 and hz = -3.
-                        rebsh = Val(tempstr) And &H7
-                        hz = Val(tempstr) And &HF0
-                        If (Val(tempstr) And &HF0) >= &H80 Then hz = hz - &H80
-                        hz = hz / &H10
-                        ' hzBU keeps the unsigned magnitude before the sign is applied.
-                        hzBU = hz
-                        If (Val(tempstr) And &HF0) >= &H80 Then hz = hz * (-1)
-                        BaudrateCorr.Value = hz
-                        reb = 0
-                        reb = rebsh
+                        ' Example: &HB5 gives flagbits = 5 and baudcorr = -3.
+                        flagbits = Val(tempstr) And &H7
+                        baudcorr = Val(tempstr) And &HF0
+                        If (Val(tempstr) And &HF0) >= &H80 Then baudcorr = baudcorr - &H80
+                        baudcorr = baudcorr / &H10
+                        If (Val(tempstr) And &HF0) >= &H80 Then baudcorr = baudcorr * (-1)
+                        BaudrateCorr.Value = baudcorr
 
-                        If reb And &H2 Then
+                        If flagbits And &H2 Then
                             HPW.Checked = True
                         Else
                             HPW.Checked = False
@@ -228,7 +222,7 @@ Partial Public Class JLCII
 
                             ' For the device types excluded above, bit 2 is not read and
                             ' extRPMaffecting is left untouched.
-                            If reb And &H4 Then
+                            If flagbits And &H4 Then
                                 extRPMaffecting.Checked = True
                                 LSextrpm = &H4
                             Else
@@ -236,19 +230,19 @@ Partial Public Class JLCII
                                 LSextrpm = &H0
                             End If
 
-                            ' Only the listed combinations change LogStop. reb 6 matches neither
+                            ' Only the listed combinations change LogStop. flagbits 6 matches neither
                             ' list, so the box keeps its previous state.
-                            If reb = 1 Or reb = 3 Or reb = 5 Or reb = 7 Then LogStop.Checked = True
+                            If flagbits = 1 Or flagbits = 3 Or flagbits = 5 Or flagbits = 7 Then LogStop.Checked = True
                             ' Without the log-stop bit, external-RPM influence is switched off and
                             ' disabled as well.
-                            If reb = 0 Or reb = 2 Or reb = 4 Then
+                            If flagbits = 0 Or flagbits = 2 Or flagbits = 4 Then
                                 LogStop.Checked = False
                                 extRPMaffecting.Checked = False
                                 extRPMaffecting.Enabled = False
                             End If
                         Else
-                            If reb = 1 Or reb = 3 Then LogStop.Checked = True
-                            If reb = 0 Or reb = 2 Then LogStop.Checked = False
+                            If flagbits = 1 Or flagbits = 3 Then LogStop.Checked = True
+                            If flagbits = 0 Or flagbits = 2 Then LogStop.Checked = False
                         End If
 
                         hottdetected = False
@@ -795,7 +789,7 @@ Partial Public Class JLCII
                 MinSpeed.Value = minspeedval
                 ' The field number advances on every comma. Field 47 has no case and is skipped,
                 ' and fields beyond 49 are ignored.
-                counter0 += 1
+                fieldno += 1
                 ' The character buffer is emptied per field, so a short value does not carry
                 ' leftover characters from a longer earlier one.
                 cleartempstr()
@@ -808,7 +802,7 @@ Partial Public Class JLCII
         ProcessHardwareConfig()
         ' LOGmode is written again after ProcessHardwareConfig, so for logging mode 2 the final
         ' text is "(2) SER" whatever that step left.
-        If SeqLog Then
+        If SerLog Then
             LOGmode.Text = "(0) OF/LV"
             LOGmode.Text = "(2) SER"
         End If

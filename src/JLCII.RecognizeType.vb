@@ -20,40 +20,40 @@ Partial Public Class JLCII
     ''' 46 and 47 depend on values set by earlier fields.
     ''' </summary>
     Private Sub recognize_jlogtype() 'old numbering
-        Dim jl2corr As Integer = 0
-        Dim slash1 As Integer = 0
+        Dim charpos As Integer = 0
+        Dim fieldcount As Integer = 0
         Dim fieldno As Integer = 0
-        Dim linelen As Integer
+        Dim layoutfamily As Integer
         Dim TextBase As Boolean = False
 
         jlogtype = 0
-        slash1 = 0
+        fieldcount = 0
 
-        ' Counts the commas first, before a trailing comma is added further down, so slash1 is the
-        ' real number of fields. Example: "9600,0,200" has 2 commas, so slash1 becomes 3.
+        ' Counts the commas first, before a trailing comma is added further down, so fieldcount is the
+        ' real number of fields. Example: "9600,0,200" has 2 commas, so fieldcount becomes 3.
         For a = 0 To Len(conflineRead) - 1 '1 must be first number, 0 second: data arrangement 15+31113103                     
             If conflineRead.Chars(a) = "," Then
-                slash1 = slash1 + 1
+                fieldcount = fieldcount + 1
             End If
         Next
-        slash1 = slash1 + 1 'slash1= 1 >> JLog1, 2.0..2.3;     11 und 16 >>>>> JLog1 2.4...2.8 fehlersuche
-        linelen = 0
-        ' linelen records the layout family taken from the field count: 11 fields gives 124, 16
+        fieldcount = fieldcount + 1 'fieldcount= 1 >> JLog1, 2.0..2.3;     11 und 16 >>>>> JLog1 2.4...2.8 fehlersuche
+        layoutfamily = 0
+        ' layoutfamily records the family taken from the field count: 11 fields gives 124, 16
         ' gives 127, 17 to 47 gives 23 and 48 or more gives 24. Any other count leaves it 0, so no
         ' family-specific branch below fires.
-        If slash1 = 11 Then
-            linelen = 124
+        If fieldcount = 11 Then
+            layoutfamily = 124
             MsgBox("Diese Config-Datei ist für JLog1, Firmware Version 2.4..2.6[.n]. Verwenden Sie JLC 4, um ihn zu bearbeiten!" & vbLf & "This config file is for a JLog1, firmware version 2.4..2.6[.n]. Use JLC 4 to process it!")
         End If
-        If slash1 = 16 Then
-            linelen = 127
+        If fieldcount = 16 Then
+            layoutfamily = 127
             MsgBox("Diese Config-Datei ist für JLog1, Firmware Version 2.7[.n]..2.8. Verwenden Sie JLC 4, um ihn zu bearbeiten!" & vbLf & "This config file is for a JLog1, firmware version 2.7[.n]..2.8. Use JLC 4 to process it!")
         End If
-        If slash1 > 16 And slash1 < 48 Then
-            linelen = 23 'JLog 2 (Jive)
+        If fieldcount > 16 And fieldcount < 48 Then
+            layoutfamily = 23 'JLog 2 (Jive)
         End If
-        If slash1 > 47 Then
-            linelen = 24 'JLog 2.5
+        If fieldcount > 47 Then
+            layoutfamily = 24 'JLog 2.5
         End If
         ' Resets HiTec and HVBEC state before parsing, so values from a previously loaded file
         ' cannot carry over.
@@ -66,12 +66,12 @@ Partial Public Class JLCII
         conflineRead = conflineRead + ","
         For a = 0 To Len(conflineRead) - 1 '1 must be first number, 0 second: data arrangement 15+31113103                              
             If Not conflineRead.Chars(a) = "," Then
-                tempstr(jl2corr) = conflineRead.Chars(a)
-                jl2corr = jl2corr + 1
+                tempstr(charpos) = conflineRead.Chars(a)
+                charpos = charpos + 1
             Else
                 ' On each comma the characters collected so far form one field. The write position
                 ' restarts at 0 and fieldno moves on by one.
-                jl2corr = 0
+                charpos = 0
                 Select Case fieldno
                     Case 0  'baudrate
                         ' Val turns text that is not a number into 0, so a damaged baud field is
@@ -81,13 +81,13 @@ Partial Public Class JLCII
                             Baudrate.Text = "JIVE"
                         Else
                             ' 38400 only counts as the motor tester layout when the line has 16
-                            ' fields (linelen 127).
-                            If baud = 38400 And linelen = 127 Then
+                            ' fields (layoutfamily 127).
+                            If baud = 38400 And layoutfamily = 127 Then
                                 Baudrate.Text = "CMT" 'must be JLog1 motor tester
                                 MsgBox("Diese Config-Datei ist für JLog1 für den Motortester SAC. Verwenden Sie JLC 4, um ihn zu bearbeiten!" & vbLf & "This config file is for a JLog1 for the motor tester SAC. Use JLC 4 to process it!")
                             Else
                                 Baudrate.Text = CStr(baud)
-                                If baud = 0 And linelen = 23 Then 'baudrate no longer independet setting
+                                If baud = 0 And layoutfamily = 23 Then 'baudrate no longer independet setting
                                     MsgBox("Diese Config-Datei ist für JLog2, Firmware Version 3.2.2B Base. Verwenden Sie JLC 4, um ihn zu bearbeiten!" & vbLf & "This config file is for a JLog2, firmware version 3.2.2B Base. Use JLC 4 to process it!")
                                     BaseLog.Visible = True
                                     Label93.Visible = True
@@ -96,7 +96,7 @@ Partial Public Class JLCII
                                     ' 2 leaves BaseLog unchanged.
                                     BaseLog.Checked = False ' old unchecked is new checked
                                 End If
-                                If baud = 1 And linelen = 23 Then 'baudrate no longer independet setting
+                                If baud = 1 And layoutfamily = 23 Then 'baudrate no longer independet setting
                                     MsgBox("Diese Config-Datei ist für JLog2, Firmware Version 3.2.2B Base. Verwenden Sie JLC 4, um ihn zu bearbeiten!" & vbLf & "This config file is for a JLog2, firmware version 3.2.2B Base. Use JLC 4 to process it!")
                                     BaseLog.Visible = True
                                     Label93.Visible = True
@@ -133,7 +133,7 @@ Partial Public Class JLCII
                     Case 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21, 22, 23, 24, 25
                     Case 26 'COM-port usage, JLog1 or 4.0.0
                         ' The raw number is kept even when none of the cases below matches. Values
-                        ' other than 0, 1, 2, 3 (with linelen 23) and 9 leave Telemetry unchanged.
+                        ' other than 0, 1, 2, 3 (with layoutfamily 23) and 9 leave Telemetry unchanged.
                         rememberedCOMuse = Val(tempstr)
                         If CInt(Val(tempstr)) = 0 And jlogtype <> 23310 And jlogtype <> 23311 Then
                             Telemetry.Text = "OF livestream"
@@ -149,7 +149,7 @@ Partial Public Class JLCII
                         End If
                         ' Unidisplay is set for any 23-layout file with value 3. Which warning
                         ' appears, if any, depends on IMC and BID from field 2.
-                        If CInt(Val(tempstr)) = 3 And linelen = 23 Then
+                        If CInt(Val(tempstr)) = 3 And layoutfamily = 23 Then
                             If jlogtype <> 23310 And jlogtype <> 23311 Then
                                 If IMC = True Then
                                     If BID = False Then
@@ -174,7 +174,7 @@ Partial Public Class JLCII
                         ' firmware 3.2/3.2.1 (or 3.2.2BID when IMC and BID are both set). Up to 6
                         ' without IMC points to 3.1. With IMC but without BID no warning is shown.
                         ftdispeed = Val(tempstr)
-                        If ftdispeed > 6 And linelen = 23 And jlogtype <> 232 And jlogtype <> 23310 And jlogtype <> 23311 And jlogtype <> 2330 Then
+                        If ftdispeed > 6 And layoutfamily = 23 And jlogtype <> 232 And jlogtype <> 23310 And jlogtype <> 23311 And jlogtype <> 2330 Then
                             If IMC = True Then
                                 If BID = False Then
                                 Else
@@ -184,7 +184,7 @@ Partial Public Class JLCII
                                 MsgBox("Diese Config-Datei ist für JLog2, Firmware Version 3.2 or 3.2.1. Verwenden Sie JLC 4, um ihn zu bearbeiten!" & vbLf & "This config file is for a JLog2, firmware version 3.2 or 3.2.1. Use JLC 4 to process it!")
                             End If
                         End If
-                        If ftdispeed < 7 And IMC = False And linelen = 23 And jlogtype <> 232 And jlogtype <> 23310 And jlogtype <> 23311 And jlogtype <> 2330 Then
+                        If ftdispeed < 7 And IMC = False And layoutfamily = 23 And jlogtype <> 232 And jlogtype <> 23310 And jlogtype <> 23311 And jlogtype <> 2330 Then
                             MsgBox("Diese Config-Datei ist für JLog2, vermutlich Firmware Version 3.1. Verwenden Sie JLC 4, um ihn zu bearbeiten!" & vbLf & "This config file is for a JLog2, presumably firmware version 3.1. Use JLC 4 to process it!")
                         End If
 

@@ -19,13 +19,13 @@ Partial Public Class JLCII
         If (ts_lastselection = "analog" Or ts_lastselection = "digital") And (ExtTempSensors.Text = "Voltage" Or ExtTempSensors.Text = "Volt+digiTmp") Then
             ' CInt rounds to the nearest even number, so the quotient can come out one too high.
             ' The check below turns it into a floor division. For example, extt1 = 47 gives 4.7,
-            ' which CInt rounds to 5; 50 > 47, so V0 becomes 4 and V00 becomes 7. For extt1 = -2,
-            ' V0 is -1 and V00 is 8, so V00 always stays in the range 0 to 9.
-            Dim V0 As Integer = CInt(extt1 / 10)
-            If (10 * V0) > extt1 Then V0 -= 1
-            Voltage0.Text = V0.ToString
-            Dim V00 As Integer = extt1 - (V0 * 10)
-            Voltage00.Text = V00.ToString
+            ' which CInt rounds to 5; 50 > 47, so volts becomes 4 and tenths becomes 7.
+            ' For extt1 = -2, volts is -1 and tenths is 8, so tenths always stays in the range 0 to 9.
+            Dim volts As Integer = CInt(extt1 / 10)
+            If (10 * volts) > extt1 Then volts -= 1
+            Voltage0.Text = volts.ToString
+            Dim tenths As Integer = extt1 - (volts * 10)
+            Voltage00.Text = tenths.ToString
         End If
 
         ' Logger types 64, 164, 94 and 104 do not accept "analog". The choice goes back to the
